@@ -72,6 +72,6 @@ Public Class Form1
         t2 = c1 + tck2 + tck4 + tck6 + tck8
         t3 = t2 * 3 + tck1 + tck3 + tck5 + tck7 + tck9
         c2 = (10 - (t3 Mod 10)) Mod 10
-        TextBox2.Text = c1 * 10 + c2
+        TextBox2.Text = c1 & c2
     End Sub
 End Class

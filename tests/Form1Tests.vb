@@ -33,7 +33,7 @@ Public Class Form1Tests
     Public Sub WorksOutTheLastTwoDigits()
         Using form As New Global.TCIDV.Form1
             form.Show()
-            For Each pair As String() In {New String() {"100000001", "46"}, New String() {"123456789", "50"}}
+            For Each pair As String() In {New String() {"100000001", "46"}, New String() {"123456789", "50"}, New String() {"170000000", "08"}}
                 form.TextBox1.Text = pair(0)
                 form.Button2.PerformClick()
                 Assert.Equal(pair(1), form.TextBox2.Text)
@@ -45,10 +45,10 @@ Public Class Form1Tests
     Public Sub DenetleSaysWhetherTheNumberIsValid()
         Using form As New Global.TCIDV.Form1
             form.Show()
-            form.TextBox1.Text = "123456789"
-            form.TextBox2.Text = "50"
+            form.TextBox1.Text = "170000000"
+            form.TextBox2.Text = "08"
             Assert.Equal("Geçerli bir TC Kimlik Numarası Girdiniz.", Says(form))
-            form.TextBox2.Text = "51"
+            form.TextBox2.Text = "80"
             Assert.Equal("Geçersiz bir TC Kimlik Numarası Girdiniz.", Says(form))
         End Using
     End Sub
