@@ -25,6 +25,10 @@ Public Class Form1
     Dim t1, c1, t2, c2, t3 As Integer
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         'Denetle Buttonu
+        If Not TextBox1.Text Like "[1-9]########" Then
+            MsgBox("Geçersiz bir TC Kimlik Numarası Girdiniz.")
+            Exit Sub
+        End If
         tckimlik = TextBox1.Text
         tck1 = Mid(tckimlik, 1, 1)
         tck2 = Mid(tckimlik, 2, 1)
@@ -44,7 +48,7 @@ Public Class Form1
         t2 = c1 + tck2 + tck4 + tck6 + tck8
         t3 = t2 * 3 + tck1 + tck3 + tck5 + tck7 + tck9
         c2 = (10 - (t3 Mod 10)) Mod 10
-        If TextBox2.Text = c1 * 10 + c2 Then
+        If TextBox2.Text = c1 & c2 Then
             MsgBox("Geçerli bir TC Kimlik Numarası Girdiniz.")
         Else
             MsgBox("Geçersiz bir TC Kimlik Numarası Girdiniz.")
@@ -57,6 +61,10 @@ Public Class Form1
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         'Oto-Calc Buttonu
+        If Not TextBox1.Text Like "[1-9]########" Then
+            MsgBox("Geçersiz bir TC Kimlik Numarası Girdiniz.")
+            Exit Sub
+        End If
         tckimlik = TextBox1.Text
         tck1 = Mid(tckimlik, 1, 1)
         tck2 = Mid(tckimlik, 2, 1)

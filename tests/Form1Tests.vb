@@ -38,6 +38,8 @@ Public Class Form1Tests
                 form.Button2.PerformClick()
                 Assert.Equal(pair(1), form.TextBox2.Text)
             Next
+            form.TextBox1.Text = "12345678"
+            Assert.Equal("Geçersiz bir TC Kimlik Numarası Girdiniz.", Says(form, form.Button2))
         End Using
     End Sub
 
@@ -47,9 +49,15 @@ Public Class Form1Tests
             form.Show()
             form.TextBox1.Text = "170000000"
             form.TextBox2.Text = "08"
-            Assert.Equal("Geçerli bir TC Kimlik Numarası Girdiniz.", Says(form))
-            form.TextBox2.Text = "80"
-            Assert.Equal("Geçersiz bir TC Kimlik Numarası Girdiniz.", Says(form))
+            Assert.Equal("Geçerli bir TC Kimlik Numarası Girdiniz.", Says(form, form.Button1))
+            For Each last As String In {"80", "8", ""}
+                form.TextBox2.Text = last
+                Assert.Equal("Geçersiz bir TC Kimlik Numarası Girdiniz.", Says(form, form.Button1))
+            Next
+            For Each first As String In {"", "012345678"}
+                form.TextBox1.Text = first
+                Assert.Equal("Geçersiz bir TC Kimlik Numarası Girdiniz.", Says(form, form.Button1))
+            Next
         End Using
     End Sub
 
@@ -60,7 +68,7 @@ Public Class Form1Tests
     End Function
 
     ' Under Mono the message box is an open form that keeps its text in the field msgbox_text.
-    Private Shared Function Says(form As Global.TCIDV.Form1) As String
+    Private Shared Function Says(form As Global.TCIDV.Form1, button As Button) As String
         Dim text As String = Nothing
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
@@ -74,7 +82,11 @@ Public Class Form1Tests
                                    Next
                                End Sub
         timer.Start()
-        form.Button1.PerformClick()
+        Try
+            button.PerformClick()
+        Finally
+            timer.Stop()
+        End Try
         Return text
     End Function
 End Class
